@@ -37,7 +37,7 @@ Module Module1
 
     Public Function getHashFrom3BytesArrays(ByVal bt As Byte(), ByVal bt1 As Byte(), ByVal bt2 As Byte()) As Byte()
 
-        Dim sha As SHA1 = New SHA1CryptoServiceProvider()
+        Dim sha As RIPEMD160 = New RIPEMD160Managed()
 
 
         sha.ComputeHash(bt)
@@ -61,6 +61,7 @@ Module Module1
             Array.Copy(hash, 0, newHash, 1, hash.Length)
 
 
+            Array.Reverse(newHash)
             bi = New BigInteger(newHash)
 
         Else
