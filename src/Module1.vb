@@ -37,15 +37,15 @@ Module Module1
 
     Public Function getHashFrom3BytesArrays(ByVal bt As Byte(), ByVal bt1 As Byte(), ByVal bt2 As Byte()) As Byte()
 
-        Dim sha As RIPEMD160 = New RIPEMD160Managed()
+        Dim ripemd As RIPEMD160 = New RIPEMD160Managed()
 
 
-        sha.ComputeHash(bt)
-        sha.TransformBlock(bt, 0, bt.Length, Nothing, 0)
-        sha.TransformBlock(bt1, 0, bt1.Length, Nothing, 0)
-        sha.TransformFinalBlock(bt2, 0, bt2.Length)
+        ripemd.ComputeHash(bt)
+        ripemd.TransformBlock(bt, 0, bt.Length, Nothing, 0)
+        ripemd.TransformBlock(bt1, 0, bt1.Length, Nothing, 0)
+        ripemd.TransformFinalBlock(bt2, 0, bt2.Length)
 
-        Return sha.Hash
+        Return ripemd.Hash
 
     End Function
 
