@@ -25,7 +25,7 @@ Module Module1
 
     Public Function getBytesFromString(ByVal sourceString As String) As Byte()
 
-        Dim result As Byte() = New Byte(sourceString.ToCharArray().Count * 4 - 1) {}
+        Dim result As Byte() = New Byte(sourceString.Length * 4 - 1) {}
         Dim resultlength As Integer = Encoding.UTF8.GetBytes(sourceString, 0, sourceString.Length, result, 0)
 
         Dim resultNoZeroChars(resultlength - 1) As Byte

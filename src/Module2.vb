@@ -72,8 +72,7 @@ Module Module2
 
         Dim ret As BigInteger = 2
         ret = BigInteger.Pow(ret, 160)
-        Dim tmp As BigInteger = ret
-        ret = tmp - getBigIntFromHash(New Byte() {255, 255, 255, 255, 255, 255, 255, 255, 255, 255, 255, 255, 255, 255, 255, 255, 255, 255, 255, 255})
+        ret = ret - getBigIntFromHash(New Byte() {255, 255, 255, 255, 255, 255, 255, 255, 255, 255, 255, 255, 255, 255, 255, 255, 255, 255, 255, 255})
         If ret.IsOne Then
             Return 0
         End If
@@ -124,7 +123,7 @@ Module Module2
         number = BigInteger.Remainder(number, 62)
         Dim password As String = getPassWordFrom3Strings("The quick brown fox jumps over the lazy cog", "", "")
 
-        If password.IndexOf(getSymbolByIndex(CInt(number))) <> 0 Then
+        If password.IndexOf(getSymbolByIndex(number)) <> 0 Then
             Return 61
         End If
 
