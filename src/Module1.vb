@@ -11,7 +11,7 @@ Module Module1
         Dim index As Integer = bigIndex
 
         If index < 10 Then
-            Return (index).ToString("0")
+            Return index.ToString("0")
         ElseIf index < 36 Then
             Return ChrW(Asc("A") + index - 10)
         ElseIf index < 62 Then
@@ -100,7 +100,7 @@ Module Module1
         Next
 
         passWord = pass.ToString()
-        If passWord.IndexOfAny(New [Char]() {"+", "^", "$", "!", "#"}) < 0 Then
+        If passWord.IndexOfAny(New Char() {"+", "^", "$", "!", "#"}) < 0 Then
 
             Return passWord + "+"
 
@@ -112,10 +112,6 @@ Module Module1
 
 
     Public Class PasswordOptions
-
-        Public Sub New()
-
-        End Sub
 
         Public length As Integer = 20
         Public size As BigInteger = 62
